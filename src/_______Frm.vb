@@ -342,7 +342,7 @@ Public Class 戸別調査データFrm
         Dim hegt As Integer = wdth * 3 / 4  '''' 高さの縮小率  幅の大きさに合わせる
 
         Dim HNo As String
-        HNo = 家屋番号
+        HNo = HousNo
         Dim FN As String
 
         Dim KP As Single
