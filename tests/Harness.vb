@@ -33,7 +33,7 @@ Module Harness
         AddHandler t.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms
-                    If f.Visible AndAlso Not known.Contains(f) Then
+                    If f.Visible AndAlso f.Modal AndAlso Not known.Contains(f) Then
                         known.Add(f)
                         Try
                             answers(n)(f)
@@ -106,7 +106,7 @@ Module Harness
         Dim files(count - 1) As String
         For i As Integer = 1 To count
             files(i - 1) = folder & i & ".png"
-            Using bmp As New Bitmap(8, 6)
+            Using bmp As New Bitmap(64, 48)
                 Using g As Graphics = Graphics.FromImage(bmp)
                     g.Clear(Color.FromArgb(i * 10, 255 - i * 10, (i * 70) Mod 256))
                 End Using
