@@ -11,6 +11,13 @@ Module Harness
         End Get
     End Property
 
+    ''' <summary>The sample house that ships with the program.</summary>
+    Public ReadOnly Property SampleHouse As String
+        Get
+            Return Path.Combine(ProgramFolder, "sample/house1.xml")
+        End Get
+    End Property
+
     Public Function OpenHouse(ByVal file As String) As 戸別調査データFrm
         Directory.SetCurrentDirectory(ProgramFolder)
         HdataFileName = New String() {file}

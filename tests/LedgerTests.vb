@@ -1,6 +1,5 @@
 Public Class LedgerTests
 
-    Private ReadOnly Sample As String = Path.Combine(ProgramFolder, "sample/house1.xml")
     Private ReadOnly SamplePhotos As String() = Enumerable.Range(1, 8).Select(Function(i) "sample/house1/photos/" & i & ".png").ToArray()
 
     ' Centres of the three photo rows, and one point left and one right on the page (1/100 inch):
@@ -35,7 +34,7 @@ Public Class LedgerTests
     <InlineData(True)>
     <InlineData(False)>
     Public Sub PreviewShowsTheWholeLedgerTwoPagesSideBySide(ByVal fromMenu As Boolean)
-        Dim frm = OpenHouse(Sample)
+        Dim frm = OpenHouse(SampleHouse)
         Dim printed As Integer = 0
         AddHandler frm.PrintDocument1.PrintPage, Sub() printed += 1
         Dim columns As Integer, rowCount As Integer
@@ -56,7 +55,7 @@ Public Class LedgerTests
 
     <Fact>
     Public Sub LedgerPrintRemindsOfDuplexThenPrintsEveryPage()
-        Dim frm = OpenHouse(Sample)
+        Dim frm = OpenHouse(SampleHouse)
         Dim reminder As String = Nothing
         Dim pages = Rendered(frm, Sub() frm.印刷ToolStripMenuItem.PerformClick(),
                              Sub(box)
@@ -71,7 +70,7 @@ Public Class LedgerTests
 
     <Fact>
     Public Sub ThreePhotosAPageOddPagesLeftEvenPagesMirrored()
-        Dim frm = OpenHouse(Sample)
+        Dim frm = OpenHouse(SampleHouse)
         Dim pages = Rendered(frm, Sub() frm.PrintOut(), PrintPages())
         frm.Close()
         Assert.Equal(3, pages.Length)
@@ -84,7 +83,7 @@ Public Class LedgerTests
 
     <Fact>
     Public Sub TheFirstTableOfEachPageCarriesTheHouseNumber()
-        Dim frm = OpenHouse(Sample)
+        Dim frm = OpenHouse(SampleHouse)
         Dim pages = Rendered(frm, Sub() frm.PrintOut(), PrintPages())
         frm.Close()
         ' The house number cell: x from the table's left + 48 to + 148, y 50 to 86.
@@ -115,7 +114,7 @@ Public Class LedgerTests
 
     <Fact>
     Public Sub AfterAJobEndsAtTheLastPhotoTheNextStartsAtPhotoOne()
-        Dim frm = OpenHouse(Sample)
+        Dim frm = OpenHouse(SampleHouse)
         Rendered(frm, Sub() frm.PrintOut(), PrintPages())
         ' As the preview's own print button does: the document printed again, with nothing reset.
         Dim pages = Rendered(frm, Sub() frm.PrintDocument1.Print())
@@ -139,7 +138,7 @@ Public Class LedgerTests
 
     <Fact>
     Public Sub PageSetupSetsTheLedgersPage()
-        Dim frm = OpenHouse(Sample)
+        Dim frm = OpenHouse(SampleHouse)
         Answering(Sub() frm.PageSet(),
                   Sub(dialog)
                       Find(Of RadioButton)(dialog, "L&andscape").Checked = True

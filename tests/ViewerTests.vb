@@ -1,7 +1,5 @@
 Public Class ViewerTests
 
-    Private ReadOnly Sample As String = Path.Combine(ProgramFolder, "sample/house1.xml")
-
     ''' <summary>The photo number shown in a slot, or Nothing for an empty slot.</summary>
     Private Shared Function Shown(ByVal list As ListView, ByVal picture As PictureBox) As String
         If list.Items.Count = 0 Then
@@ -20,7 +18,7 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub OpeningTheSampleShowsItsFirstSixPhotosWithTheirDetails()
-        Dim frm = OpenHouse(Sample)
+        Dim frm = OpenHouse(SampleHouse)
         Try
             Assert.Equal(New String() {"1", "2", "3", "4", "5", "6"}, Slots(frm))
             Dim details = frm.ListView2.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "=" & i.SubItems(1).Text)
@@ -35,7 +33,7 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub PagingStepsBySixAndKeepsTheCurrentSixAtEitherEnd()
-        Dim frm = OpenHouse(Sample)
+        Dim frm = OpenHouse(SampleHouse)
         Try
             frm.Button2.PerformClick()
             Assert.Equal(New String() {"7", "8", Nothing, Nothing, Nothing, Nothing}, Slots(frm))
@@ -54,7 +52,7 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub HouseInformationListsTheNumberAndTheInformationButNotThePhotos()
-        Dim frm = OpenHouse(Sample)
+        Dim frm = OpenHouse(SampleHouse)
         Try
             frm.ToolStripButton1.PerformClick()
             Application.DoEvents()
@@ -71,7 +69,7 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub EndClosesTheWindow()
-        Dim frm = OpenHouse(Sample)
+        Dim frm = OpenHouse(SampleHouse)
         frm.ToolStripButton5.PerformClick()
         Assert.True(frm.IsDisposed)
     End Sub
