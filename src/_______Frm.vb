@@ -707,11 +707,13 @@ Public Class 戸別調査データFrm
         firstPage = 1
         lastPage = 9999
 
+        Dim pc As System.Drawing.Printing.PrintController = PrintDocument1.PrintController
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.WindowState = FormWindowState.Maximized
         PrintPreviewDialog1.PrintPreviewControl.Columns = 2
         PrintPreviewDialog1.PrintPreviewControl.Rows = 1
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = pc
         firstPage = 0
         lastPage = 0
     End Sub
@@ -721,12 +723,15 @@ Public Class 戸別調査データFrm
         Pg_Flag = 1
         firstPage = 1
         lastPage = 9999
+        ' The preview leaves its own controller on the document; the old one is put back after it.
+        Dim pc As System.Drawing.Printing.PrintController = PrintDocument1.PrintController
         PrintPreviewDialog1.Document = PrintDocument1
         ' Two columns show an odd and an even page side by side as a spread.
         PrintPreviewDialog1.PrintPreviewControl.Columns = 2
         PrintPreviewDialog1.PrintPreviewControl.Rows = 1
         PrintPreviewDialog1.WindowState = FormWindowState.Maximized
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = pc
         ' Cleared once the preview closes. Every print path sets both again before printing.
         firstPage = 0
         lastPage = 0

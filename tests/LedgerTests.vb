@@ -53,6 +53,23 @@ Public Class LedgerTests
         Assert.Equal(1, rowCount)
     End Sub
 
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub APrintAfterThePreviewReachesTheDocumentsOwnController(ByVal fromMenu As Boolean)
+        Dim frm = OpenHouse(SampleHouse)
+        ' The preview closed; from the menu, OK to the duplex reminder; then every page.
+        Dim answers As New List(Of Action(Of Form)) From {Sub(preview) preview.Close()}
+        If fromMenu Then answers.Add(Sub(box) Find(Of Button)(box, "OK").PerformClick())
+        answers.Add(PrintPages())
+        Dim pages = Rendered(frm, Sub()
+                                      If fromMenu Then frm.印刷プレビューToolStripMenuItem.PerformClick() Else frm.PrintPre()
+                                      If fromMenu Then frm.印刷ToolStripMenuItem.PerformClick() Else frm.PrintOut()
+                                  End Sub, answers.ToArray())
+        frm.Close()
+        Assert.Equal(3, pages.Length)
+    End Sub
+
     <Fact>
     Public Sub LedgerPrintRemindsOfDuplexThenPrintsEveryPage()
         Dim frm = OpenHouse(SampleHouse)
