@@ -308,10 +308,11 @@ Public Class 戸別調査データFrm
         ' CntI is both the photo count and the last row index of APhoto.
         Dim LastNo As Integer = CntI
 
-        Dim Pen1 As New System.Drawing.Pen(System.Drawing.Color.Black)
+        ' Static, so one pen, font and format serve every page.
+        Static Pen1 As New System.Drawing.Pen(System.Drawing.Color.Black)
 
-        Dim font1 As New Font("ＭＳ 明朝", 10.5)
-        Dim format As New StringFormat
+        Static font1 As New Font("ＭＳ 明朝", 10.5)
+        Static format As New StringFormat
         format.Alignment = StringAlignment.Center
 
         With Pen1
@@ -796,6 +797,10 @@ Public Class 戸別調査データFrm
             CntPnm = CntPnm - 6
             Exit Sub
         End If
+        ' The six photos paged away from are released before the new ones are read.
+        For Each pic As PictureBox In New PictureBox() {PictureBox1, PictureBox2, PictureBox3, PictureBox4, PictureBox5, PictureBox6}
+            If pic.Image IsNot Nothing Then pic.Image.Dispose()
+        Next
         ListView2.Items.Clear()
         ListView3.Items.Clear()
         ListView4.Items.Clear()
