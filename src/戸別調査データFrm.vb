@@ -2,20 +2,13 @@ Imports System.Xml
 
 Public Class 戸別調査データFrm
 
-    ''#################################################################################################
-    '' ファイルの位置　　H_xmlFN　基本情報
-    ''##################################################################################################
-    Dim H_xmlFN As String
-    Dim ZumenFN As String
-    Dim SyasetsuFN As String
-
     Dim APhoto(100, 100) As String
 
     Dim CntI As Integer
     Dim CntN As Integer
     Dim CntAP As Integer
-    Dim CntPnm As String
-    Dim PI As Integer '' 印刷中の写真番号の議題
+    Dim CntPnm As Integer
+    Dim PI As Integer '' 印刷中の写真番号
 
     Private firstPage As Integer
     Private lastPage As Integer
@@ -40,7 +33,6 @@ Public Class 戸別調査データFrm
         Dim Xml_Hous As XmlNode
         Dim XPnode As XmlNode
         Dim Xcnode As XmlNode
-        Dim Xnode As XmlNode
         Dim Xatt As XmlAttribute
 
 
@@ -215,7 +207,6 @@ Public Class 戸別調査データFrm
     End Sub
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
 
-        Dim mainProc As System.Diagnostics.Process
         Dim startInfo As System.Diagnostics.ProcessStartInfo
 
         ''''' 常に、プログラムフォルダーをカレントフォルダーに設定
@@ -237,13 +228,11 @@ Public Class 戸別調査データFrm
 
         ' Shell execute opens the file with whatever application is registered for its extension.
         startInfo.UseShellExecute = True
-        mainProc = System.Diagnostics.Process.Start(startInfo)
-        mainProc = Nothing
+        System.Diagnostics.Process.Start(startInfo)
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
 
-        Dim mainProc As System.Diagnostics.Process
         Dim startInfo As System.Diagnostics.ProcessStartInfo
 
         ''''' 常に、プログラムフォルダーをカレントフォルダーに設定
@@ -260,8 +249,7 @@ Public Class 戸別調査データFrm
         startInfo.FileName = target
 
         startInfo.UseShellExecute = True
-        mainProc = System.Diagnostics.Process.Start(startInfo)
-        mainProc = Nothing
+        System.Diagnostics.Process.Start(startInfo)
 
     End Sub
 
@@ -297,10 +285,8 @@ Public Class 戸別調査データFrm
         ' jobs on this form. It goes back to 1 whenever a job ends, and when a starter sets
         ' Pg_Flag.
         Static Pstate As Integer = 1
-        Dim PFN As String
 
         If Pg_Flag = 1 Then
-            Pstate = 0
             Pstate = 1
             Pg_Flag = 0
         End If
@@ -323,12 +309,11 @@ Public Class 戸別調査データFrm
         '''''
         Dim SXP As Integer
         Dim SYP As Integer
-        Dim WXP, WYP As Integer
 
         Dim OXP As Integer
         Dim OYP As Integer
         Dim Xdef, Ydef, YPage As Integer
-        Dim line, wdth As Integer
+        Dim wdth As Integer
 
         SXP = 125
         SYP = 50
@@ -342,15 +327,9 @@ Public Class 戸別調査データFrm
 
         Dim hegt As Integer = wdth * 3 / 4  '''' 高さの縮小率  幅の大きさに合わせる
 
-        Dim HNo As String
-        HNo = HousNo
-        Dim FN As String
-
-        Dim KP As Single
+        Dim KP As Integer
 
         ''''' 奇数、偶数ページのカウント
-
-        Dim PN1, PN2 As Integer
 
         ' Printing always starts on an odd page. An even first page is stepped back by one, and PI
         ' jumps to the first photo of that page at three photos per page. Example: pages 4-6
@@ -386,11 +365,10 @@ Public Class 戸別調査データFrm
             Ydef = 50
             Dim img As System.Drawing.Image
 
-            PFN = APhoto(PI, 11)
             ' Image.FromFile resolves a relative column 11 path against the current directory. A
             ' missing file throws out of this handler, and the print paths catch it and show
             ' 印刷できません.
-            img = System.Drawing.Image.FromFile(PFN)
+            img = System.Drawing.Image.FromFile(APhoto(PI, 11))
 
             e.Graphics.DrawImage(img, SXP, SYP, wdth, hegt)
 
@@ -410,7 +388,7 @@ Public Class 戸別調査データFrm
             e.Graphics.DrawString("番号", font1, System.Drawing.Brushes.Black, Xdef + 24, Ydef + 18 + 36, format)
             e.Graphics.DrawString("階", font1, System.Drawing.Brushes.Black, Xdef + 24, Ydef + 18 + 72, format)
 
-            e.Graphics.DrawString(HNo, font1, System.Drawing.Brushes.Black, Xdef + 96, Ydef + 18, format)
+            e.Graphics.DrawString(HousNo, font1, System.Drawing.Brushes.Black, Xdef + 96, Ydef + 18, format)
             ' Column 1 is printed as the photo number and column 2 beside 階. Column 3 goes at the
             ' top of the large box and column 4 centred under it. W and L appear only when column
             ' 5 or 7 holds a value.
@@ -444,8 +422,7 @@ Public Class 戸別調査データFrm
             ' house-number row, so their table starts at offset 36, and 50 + 324 + 36 = 410 meets
             ' the photo top.
             YPage = 324
-            PFN = APhoto(PI, 11)
-            img = System.Drawing.Image.FromFile(PFN)
+            img = System.Drawing.Image.FromFile(APhoto(PI, 11))
             e.Graphics.DrawImage(img, SXP, SYP + 360, wdth, hegt)
 
             e.Graphics.DrawRectangle(Pen1, Xdef, Ydef + YPage + 36, 48, 36)
@@ -482,8 +459,7 @@ Public Class 戸別調査データFrm
             End If
 
             YPage = 684
-            PFN = APhoto(PI, 11)
-            img = System.Drawing.Image.FromFile(PFN)
+            img = System.Drawing.Image.FromFile(APhoto(PI, 11))
             e.Graphics.DrawImage(img, SXP, SYP + 720, wdth, hegt)
 
             e.Graphics.DrawRectangle(Pen1, Xdef, Ydef + YPage + 36, 48, 36)
@@ -532,8 +508,7 @@ Public Class 戸別調査データFrm
             Ydef = 50
 
             Dim img As System.Drawing.Image
-            PFN = APhoto(PI, 11)
-            img = System.Drawing.Image.FromFile(PFN)
+            img = System.Drawing.Image.FromFile(APhoto(PI, 11))
             e.Graphics.DrawImage(img, OXP, OYP, wdth, hegt)
 
             e.Graphics.DrawRectangle(Pen1, Xdef, Ydef, 48, 36)
@@ -551,7 +526,7 @@ Public Class 戸別調査データFrm
             e.Graphics.DrawString("番号", font1, System.Drawing.Brushes.Black, Xdef + 24, Ydef + 18 + 36, format)
             e.Graphics.DrawString("階", font1, System.Drawing.Brushes.Black, Xdef + 24, Ydef + 18 + 72, format)
 
-            e.Graphics.DrawString(HNo, font1, System.Drawing.Brushes.Black, Xdef + 96, Ydef + 18, format)
+            e.Graphics.DrawString(HousNo, font1, System.Drawing.Brushes.Black, Xdef + 96, Ydef + 18, format)
             e.Graphics.DrawString(APhoto(PI, 1), font1, System.Drawing.Brushes.Black, Xdef + 96, Ydef + 18 + 36, format)
             e.Graphics.DrawString(APhoto(PI, 2), font1, System.Drawing.Brushes.Black, Xdef + 96, Ydef + 18 + 72, format)
             e.Graphics.DrawString(APhoto(PI, 3), font1, System.Drawing.Brushes.Black, Xdef + 4, Ydef + 110)
@@ -575,8 +550,7 @@ Public Class 戸別調査データFrm
             End If
 
             YPage = 324
-            PFN = APhoto(PI, 11)
-            img = System.Drawing.Image.FromFile(PFN)
+            img = System.Drawing.Image.FromFile(APhoto(PI, 11))
             e.Graphics.DrawImage(img, OXP, OYP + 360, wdth, hegt)
 
             e.Graphics.DrawRectangle(Pen1, Xdef, Ydef + YPage + 36, 48, 36)
@@ -613,8 +587,7 @@ Public Class 戸別調査データFrm
             End If
 
             YPage = 684
-            PFN = APhoto(PI, 11)
-            img = System.Drawing.Image.FromFile(PFN)
+            img = System.Drawing.Image.FromFile(APhoto(PI, 11))
             e.Graphics.DrawImage(img, OXP, OYP + 720, wdth, hegt)
 
             e.Graphics.DrawRectangle(Pen1, Xdef, Ydef + YPage + 36, 48, 36)
