@@ -30,7 +30,7 @@ Public Class 戸別調査データFrm
         xmlRoot = xmlDoc.DocumentElement
 
 
-        Dim Xml_Hous As XmlNode
+        Dim XPlist As XmlNode
         Dim XPnode As XmlNode
         Dim Xcnode As XmlNode
         Dim Xatt As XmlAttribute
@@ -38,8 +38,8 @@ Public Class 戸別調査データFrm
 
         ' The photo list is taken to be the root's last child, and each of its children is one
         ' photo.
-        Xml_Hous = xmlRoot.LastChild
-        XPnode = Xml_Hous.FirstChild
+        XPlist = xmlRoot.LastChild
+        XPnode = XPlist.FirstChild
         Xcnode = XPnode.FirstChild
 
         Kaoku_Base_info()
@@ -48,7 +48,7 @@ Public Class 戸別調査データFrm
         CntN = 1
         CntAP = 1
         ' CntI ends equal to the number of photo elements.
-        For Each XPnode In Xml_Hous.ChildNodes
+        For Each XPnode In XPlist.ChildNodes
             CntI = CntI + 1
         Next XPnode
         CntI = CntI - 1
@@ -58,7 +58,7 @@ Public Class 戸別調査データFrm
         ' Column 1 takes the value of the photo element's first attribute, so each photo element
         ' needs at least one attribute. Its k-th child element goes to column k+1, so more than
         ' ten children would run past column 11.
-        For Each XPnode In Xml_Hous.ChildNodes
+        For Each XPnode In XPlist.ChildNodes
             Xatt = XPnode.Attributes.Item(0)
             APhoto(CntAP, CntN) = Xatt.Value
             For Each Xcnode In XPnode.ChildNodes
@@ -94,20 +94,20 @@ Public Class 戸別調査データFrm
         Xmlkaoku2 = xmlDoc.GetElementsByTagName("平面図add")
         Xmlkaoku3 = xmlDoc.GetElementsByTagName("写真説明表add")
 
-        Dim Attr1 As System.Xml.XmlElement
-        Dim Attr2 As System.Xml.XmlElement
-        Dim Attr3 As System.Xml.XmlElement
+        Dim Elem1 As System.Xml.XmlElement
+        Dim Elem2 As System.Xml.XmlElement
+        Dim Elem3 As System.Xml.XmlElement
 
-        Attr1 = Xmlkaoku1(0)
-        Attr2 = Xmlkaoku2(0)
-        Attr3 = Xmlkaoku3(0)
+        Elem1 = Xmlkaoku1(0)
+        Elem2 = Xmlkaoku2(0)
+        Elem3 = Xmlkaoku3(0)
 
         ' Only the first element with each tag anywhere in the document is used. An element with
         ' no text leaves FirstChild Nothing and Load fails here. Hpath is joined to the file names
         ' with no separator, so it must end with one.
-        Hpath = Attr1.FirstChild.Value
-        CadFN = Attr2.FirstChild.Value
-        SyaFN = Attr3.FirstChild.Value
+        Hpath = Elem1.FirstChild.Value
+        CadFN = Elem2.FirstChild.Value
+        SyaFN = Elem3.FirstChild.Value
 
 
     End Sub
@@ -934,11 +934,11 @@ Public Class 戸別調査データFrm
             ' double-click with no effect.
             Dim picF As String = System.Windows.Forms.Application.StartupPath & "\" & APhoto(CntPnm, 11)
 
-            Dim StrData As String = ProgramFolderFile(Replace(picF, "/", "\"))
-            If StrData Is Nothing Then
+            Dim target As String = ProgramFolderFile(Replace(picF, "/", "\"))
+            If target Is Nothing Then
                 Exit Sub
             End If
-            System.Diagnostics.Process.Start(StrData)
+            System.Diagnostics.Process.Start(target)
         Catch ex As Exception
 
         End Try
@@ -952,11 +952,11 @@ Public Class 戸別調査データFrm
 
             Dim picF As String = System.Windows.Forms.Application.StartupPath & "\" & APhoto(CntPnm + 1, 11)
 
-            Dim StrData As String = ProgramFolderFile(Replace(picF, "/", "\"))
-            If StrData Is Nothing Then
+            Dim target As String = ProgramFolderFile(Replace(picF, "/", "\"))
+            If target Is Nothing Then
                 Exit Sub
             End If
-            System.Diagnostics.Process.Start(StrData)
+            System.Diagnostics.Process.Start(target)
         Catch ex As Exception
 
         End Try
@@ -968,11 +968,11 @@ Public Class 戸別調査データFrm
 
             Dim picF As String = System.Windows.Forms.Application.StartupPath & "\" & APhoto(CntPnm + 2, 11)
 
-            Dim StrData As String = ProgramFolderFile(Replace(picF, "/", "\"))
-            If StrData Is Nothing Then
+            Dim target As String = ProgramFolderFile(Replace(picF, "/", "\"))
+            If target Is Nothing Then
                 Exit Sub
             End If
-            System.Diagnostics.Process.Start(StrData)
+            System.Diagnostics.Process.Start(target)
         Catch ex As Exception
 
         End Try
@@ -983,11 +983,11 @@ Public Class 戸別調査データFrm
 
             Dim picF As String = System.Windows.Forms.Application.StartupPath & "\" & APhoto(CntPnm + 3, 11)
 
-            Dim StrData As String = ProgramFolderFile(Replace(picF, "/", "\"))
-            If StrData Is Nothing Then
+            Dim target As String = ProgramFolderFile(Replace(picF, "/", "\"))
+            If target Is Nothing Then
                 Exit Sub
             End If
-            System.Diagnostics.Process.Start(StrData)
+            System.Diagnostics.Process.Start(target)
         Catch ex As Exception
 
         End Try
@@ -998,11 +998,11 @@ Public Class 戸別調査データFrm
 
             Dim picF As String = System.Windows.Forms.Application.StartupPath & "\" & APhoto(CntPnm + 4, 11)
 
-            Dim StrData As String = ProgramFolderFile(Replace(picF, "/", "\"))
-            If StrData Is Nothing Then
+            Dim target As String = ProgramFolderFile(Replace(picF, "/", "\"))
+            If target Is Nothing Then
                 Exit Sub
             End If
-            System.Diagnostics.Process.Start(StrData)
+            System.Diagnostics.Process.Start(target)
         Catch ex As Exception
 
         End Try
@@ -1012,11 +1012,11 @@ Public Class 戸別調査データFrm
         Try
             Dim picF As String = System.Windows.Forms.Application.StartupPath & "\" & APhoto(CntPnm + 5, 11)
 
-            Dim StrData As String = ProgramFolderFile(Replace(picF, "/", "\"))
-            If StrData Is Nothing Then
+            Dim target As String = ProgramFolderFile(Replace(picF, "/", "\"))
+            If target Is Nothing Then
                 Exit Sub
             End If
-            System.Diagnostics.Process.Start(StrData)
+            System.Diagnostics.Process.Start(target)
         Catch ex As Exception
 
         End Try
